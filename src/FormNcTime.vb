@@ -1,0 +1,5 @@
+' PLACEHOLDER: to be written.
+Public Class FormNcTime
+    Inherits Form
+    Friend LblFile As New Label
+End Class

@@ -1,0 +1,4 @@
+' PLACEHOLDER: to be written.
+Public Class FormSet
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+' PLACEHOLDER: to be written.
+Public Class FormWeb
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+' PLACEHOLDER: to be written.
+Public Class UserFormMente
+    Inherits Form
+End Class
