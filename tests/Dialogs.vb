@@ -29,15 +29,18 @@ Public Class Dialogs
 
     Private Sub CloseModal()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Modal OrElse Not f.Visible Then Continue For
+            If Not f.Modal OrElse Not f.Visible OrElse Forms.Contains(f) Then Continue For
             Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If text IsNot Nothing Then
                 Messages.Add(CStr(text.GetValue(f)))
                 f.DialogResult = Answer
             Else
+                ' Posted, so a message box the form opens is closed by a later tick.
                 Forms.Add(f)
-                If OnForm IsNot Nothing Then OnForm(f)
-                f.Close()
+                f.BeginInvoke(Sub()
+                                  If OnForm IsNot Nothing Then OnForm(f)
+                                  f.Close()
+                              End Sub)
             End If
         Next
     End Sub

@@ -1,0 +1,85 @@
+Public Class FormMainTests
+
+    ''' <summary>Runs a test with its own Language.ini and Parameter.ini, and puts the shipped ones back.</summary>
+    Private Shared Sub WithIni(ByVal language As String, ByVal parameter As String, ByVal act As Action)
+        Dim dir = Application.StartupPath
+        Dim saved = {"Language.ini", "Parameter.ini"}.ToDictionary(Function(n) n, Function(n) If(File.Exists(Path.Combine(dir, n)), File.ReadAllText(Path.Combine(dir, n)), Nothing))
+        Try
+            File.WriteAllText(Path.Combine(dir, "Language.ini"), language)
+            File.WriteAllText(Path.Combine(dir, "Parameter.ini"), parameter)
+            act()
+        Finally
+            For Each kv In saved
+                If kv.Value IsNot Nothing Then File.WriteAllText(Path.Combine(dir, kv.Key), kv.Value) Else File.Delete(Path.Combine(dir, kv.Key))
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StartReadsBothFilesAndCloseWritesParameters()
+        WithIni("ENGLISH" & vbCrLf & "ON" & vbCrLf, "edit.exe" & vbCrLf & "1000" & vbCrLf & "2000" & vbCrLf & "3000" & vbCrLf & "1.5" & vbCrLf & "0.5" & vbCrLf,
+            Sub()
+                Dim menu As New FormMain
+                menu.Show()
+                Assert.True(English)
+                Assert.Equal("Corner Plane Cut", menu.Text)
+                Assert.True(menu.btnEnglish.Visible)
+                Assert.Equal("Japanese", menu.btnEnglish.Text)
+                Assert.Equal({1000, 2000, 3000}, {FastX, FastY, FastZ})
+                Assert.Equal({1.5, 0.5}, {G00Hosei, G01Hosei})
+                Assert.Equal("edit.exe", UseEditor)
+
+                FastZ = 4000
+                menu.Close()
+                Assert.Equal({"edit.exe", "1000", "2000", "4000", "1.5", "0.5"}, File.ReadAllLines(Path.Combine(Curdr, "Parameter.ini")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LanguageButtonSwitchesTheMenu()
+        WithIni("JAPANESE" & vbCrLf & "ON" & vbCrLf, "",
+            Sub()
+                Dim menu As New FormMain
+                menu.Show()
+                Assert.Equal("角面取り　ＮＣデータ作成", menu.Text)
+                Assert.Equal("English", menu.btnEnglish.Text)
+                menu.btnEnglish.PerformClick()
+                Assert.Equal("Corner Plane Cut", menu.Text)
+                Assert.Equal("RADIUS", menu.btnRadius.Text)
+                menu.btnEnglish.PerformClick()
+                Assert.Equal("ラジアス", menu.btnRadius.Text)
+                menu.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsKeepValidValuesAndRefuseOthers()
+        English = False
+        UseEditor = "a" : FastX = 100 : FastY = 100 : FastZ = 100 : G00Hosei = 1 : G01Hosei = 1
+        Dim setfrm As New FormSet
+        setfrm.Show()
+        For Each bad In {({"x", "100"}, "数値を入力してください。"), ({"100", "0"}, "早送り速度が、０かマイナスです。")}
+            setfrm.txtFastX.Text = bad.Item1(0)
+            setfrm.txtFastZ.Text = bad.Item1(1)
+            Dim d = Dialogs.Run(Sub() setfrm.btnOK.PerformClick())
+            Assert.Equal({bad.Item2}, d.Messages)
+            Assert.False(setfrm.IsDisposed)
+        Next
+        setfrm.btnCancel.PerformClick()
+        Assert.Equal({100, 100, 100}, {FastX, FastY, FastZ})
+
+        setfrm = New FormSet
+        Dim shown = Dialogs.Run(Sub() setfrm.ShowDialog(), onForm:=
+            Sub(f)
+                setfrm.txtEditor.Text = "vi"
+                setfrm.txtFastY.Text = "8000"
+                setfrm.txtG01Hosei.Text = "1.2"
+                setfrm.btnOK.PerformClick()
+            End Sub)
+        Assert.Empty(shown.Messages)
+        Assert.Equal("vi", UseEditor)
+        Assert.Equal(8000, FastY)
+        Assert.Equal(1.2, G01Hosei)
+    End Sub
+
+End Class
