@@ -129,7 +129,7 @@ Public Class FormGraphVslotR
 
     End Sub
 
-    Private Sub plotKozai()
+    Protected Overridable Sub plotKozai()
         '******************** ＶひりかえしのＰ点へのプロット*****************************
         '*********************** 頭部の塗りつぶし ******************************
         Dim lines(4) As Line
