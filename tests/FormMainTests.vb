@@ -82,4 +82,16 @@ Public Class FormMainTests
         Assert.Equal(1.2, G01Hosei)
     End Sub
 
+    <Fact>
+    Public Sub NewsLinkOpensTheNewsPage()
+        Dim menu As New FormMain
+        menu.Show()
+        menu.GetType().GetMethod("LinkLabel1_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {menu.LinkLabel1, Nothing})
+        Dim web = Application.OpenForms.OfType(Of FormWeb).Single()
+        Assert.Equal("最新情報", web.Text)
+        Assert.Equal(DockStyle.Fill, web.WebBrowser1.Dock)
+        web.Close()
+        menu.Close()
+    End Sub
+
 End Class
