@@ -56,6 +56,57 @@ Public Class FormDInsideRTests
     End Sub
 
     <Fact>
+    Public Sub DisplayTimeAndEditButtonsUseTheFilesStartWrote()
+        Start()
+        ' Each viewer opens over File10 from its own program and paints it with no message.
+        Dim shown As Form = Nothing, file10 = ""
+        Dim paint As Action(Of Form) = Sub(v)
+                                           shown = v : v.Refresh() : Application.DoEvents()
+                                           file10 = File.ReadAllText(Path.Combine(Curdr, "File10")).Replace(vbLf, "|")
+                                       End Sub
+        For Each b In {(F.BtnDisp, "-28.050 0.000 -0.707 -28.050 100.000 -0.707"), (F.BtnDispCheck, "-28.757 0.000 0.000 -28.757 100.000 0.000")}
+            Assert.Empty(Dialogs.Run(AddressOf b.Item1.PerformClick, onForm:=paint).Messages)
+            Assert.IsType(Of FormGraphMenInside)(shown)
+            Assert.Contains("|1011|" & b.Item2 & "|", file10)
+        Next
+        ' TIME names the program and shows rapid + cutting = total.
+        FastX = 10000 : FastY = 10000 : FastZ = 5000 : G00Hosei = 1 : G01Hosei = 1
+        Dim t As FormNcTime = Nothing
+        Assert.Empty(Dialogs.Run(Sub() F.BtnTimeA.PerformClick(), onForm:=Sub(v) t = CType(v, FormNcTime)).Messages)
+        Dim mins = {t.LblRapid, t.LblCut, t.LblTotal}.Select(Function(l) Val(l.Text)).ToArray()
+        Assert.Equal("a.nc", t.LblFile.Text)
+        Assert.True(mins(0) > 0 And mins(1) > 0)
+        Assert.Equal(mins(0) + mins(1), mins(2), 1)
+        ' EDIT hands the program's path to the editor set in Settings.
+        Dim marker = Path.Combine(Dir, "edited")
+        UseEditor = Path.Combine(Dir, "editor.sh")
+        File.WriteAllText(UseEditor, "#!/bin/sh" & vbLf & "printf %s ""$1"" > " & marker & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & UseEditor).WaitForExit()
+        For Each b In {(F.btnEdit, "a.nc"), (F.btnEditC, "c.nc")}
+            File.Delete(marker)
+            b.Item1.PerformClick()
+            Threading.SpinWait.SpinUntil(Function() File.Exists(marker) AndAlso New FileInfo(marker).Length > 0, 5000)
+            Assert.EndsWith("\" & b.Item2, File.ReadAllText(marker))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ReadDataTakesTheShapeFromLines9To16OfFormDInsidesIni()
+        ' FormDInside writes rapid Z, depth, widths, angle, radius and Y start and end as lines
+        ' 9 to 16; the tool and cutting boxes stay as they are.
+        Dim ini = Path.Combine(Curdr, "DRInside.ini")
+        Dim old = If(File.Exists(ini), File.ReadAllBytes(ini), Nothing)
+        Try
+            File.WriteAllLines(ini, Enumerable.Range(1, 22).Select(Function(i) CStr(i)))
+            F.btnReadData.PerformClick()
+            Assert.Equal({"9", "10", "11", "12", "13", "14", "15", "16", "6", "500"},
+                         {F.txtZrapid, F.txtDepth, F.txtHaba1, F.txtHaba2, F.txtAng, F.txtRad, F.txtYstart, F.txtYend, F.txtDia, F.txtFeed}.Select(Function(t) t.Text))
+        Finally
+            If old Is Nothing Then File.Delete(ini) Else File.WriteAllBytes(ini, old)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TwoWayWithoutG92AndACornerNoWiderThanTheBallHasNoArcCut()
         ' Ball 10 with 0.5 left (CutterR 5.5) on a 60 degree wall 8 deep: the tip starts at
         ' X -16.825 Z 0.5 and steps X 0.35, Z 0.606; the corner R2 is smaller than 5.5, so the
