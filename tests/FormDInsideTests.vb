@@ -70,39 +70,11 @@ Public Class FormDInsideTests
         Dim f = Open(Valid)
         f.RdoBtn2way.Checked = True : f.RdoBtnNo.Checked = True
         Dialogs.Run(Sub() f.btnExe.PerformClick())
-        ' Each viewer opens over File10 from its own program and paints it with no message.
-        Dim shown As Form = Nothing, file10 = ""
-        Dim paint As Action(Of Form) = Sub(v)
-                                           shown = v : v.Refresh() : Application.DoEvents()
-                                           file10 = File.ReadAllText(Path.Combine(Curdr, "File10")).Replace(vbLf, "|")
-                                       End Sub
-        For Each b In {(f.BtnDisp, "2.371 0.000 -0.800 2.371 50.000 -0.800"), (f.BtnDispCheck, "-15.503 0.000 0.200 -14.503 0.000 -0.800"),
-                       (f.BtnDispSiage, "2.146 0.000 -10.000 2.146 50.000 -10.000")}
-            Assert.Empty(Dialogs.Run(AddressOf b.Item1.PerformClick, onForm:=paint).Messages)
-            Assert.IsType(Of FormGraphMenInside)(shown)
-            Assert.Contains("|1011|" & b.Item2 & "|", file10)
-        Next
-        ' Each TIME names its program and shows rapid + cutting = total.
-        FastX = 10000 : FastY = 10000 : FastZ = 5000 : G00Hosei = 1 : G01Hosei = 1
-        For Each b In {(f.BtnTimeA, "rough.nc"), (f.BtnTimeS, "floor.nc")}
-            Dim t As FormNcTime = Nothing
-            Assert.Empty(Dialogs.Run(AddressOf b.Item1.PerformClick, onForm:=Sub(v) t = CType(v, FormNcTime)).Messages)
-            Dim mins = {t.LblRapid, t.LblCut, t.LblTotal}.Select(Function(l) Val(l.Text)).ToArray()
-            Assert.Equal(b.Item2, t.LblFile.Text)
-            Assert.True(mins(0) > 0 And mins(1) > 0)
-            Assert.Equal(mins(0) + mins(1), mins(2), 1)
-        Next
-        ' Each EDIT hands its program's path to the editor set in Settings.
-        Dim marker = Path.Combine(Dir, "edited")
-        UseEditor = Path.Combine(Dir, "editor.sh")
-        File.WriteAllText(UseEditor, "#!/bin/sh" & vbLf & "printf %s ""$1"" > " & marker & vbLf)
-        Diagnostics.Process.Start("chmod", "+x " & UseEditor).WaitForExit()
-        For Each b In {(f.btnEdit, "rough.nc"), (f.btnEditC, "check.nc"), (f.btnEditS, "floor.nc")}
-            File.Delete(marker)
-            b.Item1.PerformClick()
-            Threading.SpinWait.SpinUntil(Function() File.Exists(marker) AndAlso New FileInfo(marker).Length > 0, 5000)
-            Assert.EndsWith("\" & b.Item2, File.ReadAllText(marker))
-        Next
+        CheckViewers(GetType(FormGraphMenInside), (f.BtnDisp, "|1011|2.371 0.000 -0.800 2.371 50.000 -0.800|"),
+                     (f.BtnDispCheck, "|1011|-15.503 0.000 0.200 -14.503 0.000 -0.800|"),
+                     (f.BtnDispSiage, "|1011|2.146 0.000 -10.000 2.146 50.000 -10.000|"))
+        CheckTimes((f.BtnTimeA, "rough.nc"), (f.BtnTimeS, "floor.nc"))
+        CheckEdits(Dir, (f.btnEdit, "rough.nc"), (f.btnEditC, "check.nc"), (f.btnEditS, "floor.nc"))
         f.Dispose()
     End Sub
 

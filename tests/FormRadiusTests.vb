@@ -57,36 +57,10 @@ Public Class FormRadiusTests
         Dim f = Open(Valid)
         f.RdoBtn2way.Checked = True : f.RdoBtnNo.Checked = True
         Dialogs.Run(Sub() f.btnExe.PerformClick())
-        ' Each viewer opens over File10 from its own program and paints it with no message.
-        Dim shown As Form = Nothing, file10 = ""
-        Dim paint As Action(Of Form) = Sub(v)
-                                           shown = v : v.Refresh() : Application.DoEvents()
-                                           file10 = File.ReadAllText(Path.Combine(Curdr, "File10")).Replace(vbLf, "|")
-                                       End Sub
-        For Each b In {(f.BtnDisp, "6.914 -5.000 -0.500 4.457 -5.000 -0.500"), (f.BtnDispCheck, "6.914 -5.000 -0.500 7.414 -5.000 -1.000")}
-            Assert.Empty(Dialogs.Run(AddressOf b.Item1.PerformClick, onForm:=paint).Messages)
-            Assert.IsType(Of FormGraphMentori)(shown)
-            Assert.Contains("|1011|" & b.Item2 & "|", file10)
-        Next
-        ' TIME names the program and shows rapid + cutting = total.
-        FastX = 10000 : FastY = 10000 : FastZ = 5000 : G00Hosei = 1 : G01Hosei = 1
-        Dim t As FormNcTime = Nothing
-        Assert.Empty(Dialogs.Run(Sub() f.BtnTimeS.PerformClick(), onForm:=Sub(v) t = CType(v, FormNcTime)).Messages)
-        Dim mins = {t.LblRapid, t.LblCut, t.LblTotal}.Select(Function(l) Val(l.Text)).ToArray()
-        Assert.Equal("cut.nc", t.LblFile.Text)
-        Assert.True(mins(0) > 0 And mins(1) > 0)
-        Assert.Equal(mins(0) + mins(1), mins(2), 1)
-        ' EDIT hands the program's path to the editor set in Settings.
-        Dim marker = Path.Combine(Dir, "edited")
-        UseEditor = Path.Combine(Dir, "editor.sh")
-        File.WriteAllText(UseEditor, "#!/bin/sh" & vbLf & "printf %s ""$1"" > " & marker & vbLf)
-        Diagnostics.Process.Start("chmod", "+x " & UseEditor).WaitForExit()
-        For Each b In {(f.btnEditR, "cut.nc"), (f.btnEditC, "check.nc")}
-            File.Delete(marker)
-            b.Item1.PerformClick()
-            Threading.SpinWait.SpinUntil(Function() File.Exists(marker) AndAlso New FileInfo(marker).Length > 0, 5000)
-            Assert.EndsWith("\" & b.Item2, File.ReadAllText(marker))
-        Next
+        CheckViewers(GetType(FormGraphMentori), (f.BtnDisp, "|1011|6.914 -5.000 -0.500 4.457 -5.000 -0.500|"),
+                     (f.BtnDispCheck, "|1011|6.914 -5.000 -0.500 7.414 -5.000 -1.000|"))
+        CheckTimes((f.BtnTimeS, "cut.nc"))
+        CheckEdits(Dir, (f.btnEditR, "cut.nc"), (f.btnEditC, "check.nc"))
         f.Dispose()
     End Sub
 

@@ -63,38 +63,11 @@ Public Class FormVslotRTests
     <Fact>
     Public Sub DisplayTimeAndEditButtonsUseTheFilesStartWrote()
         Start()
-        ' Each viewer opens over File10 from its own program, the ball drawn at each feed along Y,
-        ' and paints it with no message.
-        Dim shown As Form = Nothing, file10 = ""
-        Dim paint As Action(Of Form) = Sub(v)
-                                           shown = v : v.Refresh() : Application.DoEvents()
-                                           file10 = File.ReadAllText(Path.Combine(Curdr, "File10")).Replace(vbLf, "|")
-                                       End Sub
-        For Each b In {(F.BtnDisp, "|1014|0.000 0.000 1.646 2.000 2|1011|0.000 0.000 -0.354 0.000 100.000 -0.354|"),
-                       (F.BtnDispCheck, "|1011|16.243 0.000 0.000 15.889 0.000 -0.354|")}
-            Assert.Empty(Dialogs.Run(AddressOf b.Item1.PerformClick, onForm:=paint).Messages)
-            Assert.IsType(Of FormGraphVslotR)(shown)
-            Assert.Contains(b.Item2, file10)
-        Next
-        ' TIME names the program and shows rapid + cutting = total.
-        FastX = 10000 : FastY = 10000 : FastZ = 5000 : G00Hosei = 1 : G01Hosei = 1
-        Dim t As FormNcTime = Nothing
-        Assert.Empty(Dialogs.Run(Sub() F.BtnTimeA.PerformClick(), onForm:=Sub(v) t = CType(v, FormNcTime)).Messages)
-        Dim mins = {t.LblRapid, t.LblCut, t.LblTotal}.Select(Function(l) Val(l.Text)).ToArray()
-        Assert.Equal("a.nc", t.LblFile.Text)
-        Assert.True(mins(0) > 0 And mins(1) > 0)
-        Assert.Equal(mins(0) + mins(1), mins(2), 1)
-        ' EDIT hands the program's path to the editor set in Settings.
-        Dim marker = Path.Combine(Dir, "edited")
-        UseEditor = Path.Combine(Dir, "editor.sh")
-        File.WriteAllText(UseEditor, "#!/bin/sh" & vbLf & "printf %s ""$1"" > " & marker & vbLf)
-        Diagnostics.Process.Start("chmod", "+x " & UseEditor).WaitForExit()
-        For Each b In {(F.btnEdit, "a.nc"), (F.btnEditC, "c.nc")}
-            File.Delete(marker)
-            b.Item1.PerformClick()
-            Threading.SpinWait.SpinUntil(Function() File.Exists(marker) AndAlso New FileInfo(marker).Length > 0, 5000)
-            Assert.EndsWith("\" & b.Item2, File.ReadAllText(marker))
-        Next
+        ' The ball is drawn at each feed along Y.
+        CheckViewers(GetType(FormGraphVslotR), (F.BtnDisp, "|1014|0.000 0.000 1.646 2.000 2|1011|0.000 0.000 -0.354 0.000 100.000 -0.354|"),
+                     (F.BtnDispCheck, "|1011|16.243 0.000 0.000 15.889 0.000 -0.354|"))
+        CheckTimes((F.BtnTimeA, "a.nc"))
+        CheckEdits(Dir, (F.btnEdit, "a.nc"), (F.btnEditC, "c.nc"))
     End Sub
 
     <Fact>
