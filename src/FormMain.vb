@@ -145,7 +145,7 @@ Public Class FormMain
             '●パラメータファイル読込み
             If File.Exists(Curdr & "\Parameter.ini") Then
 
-                Dim sr As New StreamReader(Curdr & "\Parameter.ini")
+                Using sr As New StreamReader(Curdr & "\Parameter.ini")
 
                 ' Expected line order is editor, FastX, FastY, FastZ, G00Hosei, G01Hosei. A
                 ' non-numeric line throws into the Catch below, and values read before it are
@@ -157,7 +157,7 @@ Public Class FormMain
                 FastZ = CInt(sr.ReadLine)
                 G00Hosei = CDbl(sr.ReadLine)
                 G01Hosei = CDbl(sr.ReadLine)
-                sr.Close()
+                End Using
             End If
 
             ' Skipped when either file fails to load, so the screen keeps its designer texts.

@@ -2,6 +2,7 @@ Public Class FormDInsideRTests
     Implements IDisposable
 
     Private ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
+    Private ReadOnly Lang As New Language(False)
     Private ReadOnly F As New FormDInsideR
 
     ' Ball 6 in a 45 degree wall 10 deep (widths 30 and 20) with corner R5: hand-worked, the ball
@@ -22,6 +23,7 @@ Public Class FormDInsideRTests
     Public Sub Dispose() Implements IDisposable.Dispose
         F.Dispose()
         Directory.Delete(Dir, True)
+        Lang.Dispose()
     End Sub
 
     Private Function Start(Optional answer As DialogResult = DialogResult.OK) As List(Of String)
@@ -149,6 +151,7 @@ Public Class FormDInsideRTests
     <Fact>
     Public Sub ValuesAreSavedOnCloseAndReadBackOnOpen()
         Dim ini = Path.Combine(Application.StartupPath, "DRInsideR.ini")
+        Dim old = If(File.Exists(ini), File.ReadAllBytes(ini), Nothing)
         Try
             F.txtRad.Text = "7.5"
             F.txtFile2.Text = "chk.nc"
@@ -165,7 +168,7 @@ Public Class FormDInsideRTests
                 Assert.True(g.RdoBtn2way.Checked)
             End Using
         Finally
-            File.Delete(ini)
+            If old Is Nothing Then File.Delete(ini) Else File.WriteAllBytes(ini, old)
         End Try
     End Sub
 End Class

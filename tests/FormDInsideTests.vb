@@ -1,13 +1,13 @@
 Public Class FormDInsideTests
     Implements IDisposable
 
+    Private ReadOnly Lang As New Language(False)
     Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     ' Rapid Z, depth, upper and lower width, angle, inside radius, Y start and end, diameter,
     ' corner R, feed, speed, standard and limit width, Z down, remainder.
     Private ReadOnly Valid As String() = {"5", "10", "20", "10", "45", "5", "0", "50", "10", "1", "400", "2000", "3", "3.2", "1", "0.2"}
 
     Private Function Open(v As String()) As FormDInside
-        English = False
         Directory.CreateDirectory(Dir)
         Dim f As New FormDInside
         f.Show()
@@ -181,5 +181,6 @@ Public Class FormDInsideTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
+        Lang.Dispose()
     End Sub
 End Class

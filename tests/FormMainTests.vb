@@ -1,7 +1,10 @@
 Public Class FormMainTests
+    Implements IDisposable
+
+    Private ReadOnly Lang As New Language(False)
 
     ''' <summary>Runs a test with its own Language.ini and Parameter.ini, and puts the shipped ones back.</summary>
-    Private Shared Sub WithIni(ByVal language As String, ByVal parameter As String, ByVal act As Action)
+    Friend Shared Sub WithIni(ByVal language As String, ByVal parameter As String, ByVal act As Action)
         Dim dir = Application.StartupPath
         Dim saved = {"Language.ini", "Parameter.ini"}.ToDictionary(Function(n) n, Function(n) If(File.Exists(Path.Combine(dir, n)), File.ReadAllText(Path.Combine(dir, n)), Nothing))
         Try
@@ -54,7 +57,6 @@ Public Class FormMainTests
 
     <Fact>
     Public Sub SettingsKeepValidValuesAndRefuseOthers()
-        English = False
         UseEditor = "a" : FastX = 100 : FastY = 100 : FastZ = 100 : G00Hosei = 1 : G01Hosei = 1
         Dim setfrm As New FormSet
         setfrm.Show()
@@ -84,14 +86,33 @@ Public Class FormMainTests
 
     <Fact>
     Public Sub NewsLinkOpensTheNewsPage()
-        Dim menu As New FormMain
-        menu.Show()
-        menu.GetType().GetMethod("LinkLabel1_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {menu.LinkLabel1, Nothing})
-        Dim web = Application.OpenForms.OfType(Of FormWeb).Single()
-        Assert.Equal("最新情報", web.Text)
-        Assert.Equal(DockStyle.Fill, web.WebBrowser1.Dock)
-        web.Close()
-        menu.Close()
+        WithIni("JAPANESE", "",
+            Sub()
+                Dim menu As New FormMain
+                menu.Show()
+                menu.GetType().GetMethod("LinkLabel1_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {menu.LinkLabel1, Nothing})
+                Dim web = Application.OpenForms.OfType(Of FormWeb).Single()
+                Assert.Equal("最新情報", web.Text)
+                Assert.Equal(DockStyle.Fill, web.WebBrowser1.Dock)
+                web.Close()
+                menu.Close()
+            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AParameterIniItCannotReadIsReportedAndWrittenAgainOnClose()
+        WithIni("JAPANESE", "vi" & vbCrLf & "fast" & vbCrLf & "1" & vbCrLf & "1" & vbCrLf & "1" & vbCrLf & "1" & vbCrLf,
+            Sub()
+                UseEditor = "" : FastX = 100 : FastY = 200 : FastZ = 300 : G00Hosei = 1 : G01Hosei = 1
+                Dim menu As New FormMain
+                Dim d = Dialogs.Run(Sub() menu.Show())
+                Assert.Contains("Parameter.iniファイルが読めません。", Assert.Single(d.Messages))
+                menu.Close()
+                Assert.Equal({"vi", "100", "200", "300", "1", "1"}, File.ReadAllLines(Path.Combine(Curdr, "Parameter.ini")))
+            End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Lang.Dispose()
+    End Sub
 End Class

@@ -1,13 +1,13 @@
 Public Class FormRadiusTests
     Implements IDisposable
 
+    Private ReadOnly Lang As New Language(False)
     Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     ' Rapid Z, angle, start and end height, Y start and end, diameter, corner R, feed, speed,
     ' Z down, standard and limit width, remainder, X distance.
     Private ReadOnly Valid As String() = {"5", "45", "0", "-1.2", "-5", "55", "10", "1", "500", "3000", "0.5", "0.5", "0.6", "0", "2"}
 
     Private Function Open(v As String()) As FormRadius
-        English = False
         Directory.CreateDirectory(Dir)
         Dim f As New FormRadius
         f.Show()
@@ -136,5 +136,6 @@ Public Class FormRadiusTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
+        Lang.Dispose()
     End Sub
 End Class

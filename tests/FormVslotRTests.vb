@@ -2,6 +2,7 @@ Public Class FormVslotRTests
     Implements IDisposable
 
     Private ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
+    Private ReadOnly Lang As New Language(False)
     Private ReadOnly F As New FormVslotR
     Private ReadOnly Boxes As TextBox()
 
@@ -23,6 +24,7 @@ Public Class FormVslotRTests
     Public Sub Dispose() Implements IDisposable.Dispose
         F.Dispose()
         Directory.Delete(Dir, True)
+        Lang.Dispose()
     End Sub
 
     Private Function Start(Optional answer As DialogResult = DialogResult.OK) As List(Of String)
@@ -160,6 +162,7 @@ Public Class FormVslotRTests
     <Fact>
     Public Sub ValuesAreSavedOnCloseAndReadBackOnOpen()
         Dim ini = Path.Combine(Application.StartupPath, "VslotR.ini")
+        Dim old = If(File.Exists(ini), File.ReadAllBytes(ini), Nothing)
         Try
             F.txtVmizoZ.Text = "17.5"
             F.rdbOutside.Checked = True
@@ -174,7 +177,7 @@ Public Class FormVslotRTests
                 Assert.True(g.RdoBtnNo.Checked)
             End Using
         Finally
-            File.Delete(ini)
+            If old Is Nothing Then File.Delete(ini) Else File.WriteAllBytes(ini, old)
         End Try
     End Sub
 End Class

@@ -1,9 +1,11 @@
 Imports System.Drawing
 
 Public Class KadoMathTests
+    Implements IDisposable
+
+    Private ReadOnly Lang As New Language(False)
 
     Private Shared Function Kakudo(ByVal ang As String, ByVal tate As String, ByVal yoko As String) As FormKakudo
-        English = False
         Dim f As New FormKakudo
         f.Show()
         f.TxtAngle.Text = ang : f.TxtTate.Text = tate : f.TxtYoko.Text = yoko
@@ -92,7 +94,6 @@ Public Class KadoMathTests
 
     <Fact>
     Public Sub ViewersDrawTheirOwnStockAndTitle()
-        English = False
         Curdr = Path.Combine(Path.GetTempPath(), "KadoMathTests")
         Directory.CreateDirectory(Curdr)
         File.WriteAllText(Curdr & "/File10", "1012" & vbLf & "0 0 5 -5 20 5" & vbLf & "-9999" & vbLf)
@@ -119,5 +120,9 @@ Public Class KadoMathTests
         Assert.Empty(d.Messages)
         Assert.Equal({"斜め内側Ｒ面　描画　（　ピッチ　１０ｍｍ　）", "角面取り　描画　（　ピッチ　１０ｍｍ　）"}, {tIn, tMe})
         Assert.Equal({Color.Magenta.ToArgb(), Color.Magenta.ToArgb()}, {cIn.ToArgb(), cMe.ToArgb()})
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Lang.Dispose()
     End Sub
 End Class

@@ -1,6 +1,9 @@
 Imports Microsoft.Win32
 
 Public Class LicenceTests
+    Implements IDisposable
+
+    Private ReadOnly Lang As New Language(False)
 
     Private Shared Sub RemoveMarks()
         Registry.LocalMachine.DeleteSubKeyTree("Software\Mnte", False)
@@ -9,18 +12,21 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub MenuRefusesWithTheStandInAndOpensNoScreen()
-        Dim menu As New FormMain
-        menu.Show()
-        Try
-            For Each btn In {menu.btnRadius, menu.btnCalc, menu.btnInR, menu.btnInRB, menu.btnVslotR}
-                Dim d = Dialogs.Run(Sub() btn.PerformClick())
-                Assert.Equal({"正常なKadomen_UserMath.dllファイルがありません。"}, d.Messages)
-                Assert.Empty(d.Forms)
-                Assert.Equal({"FormMain"}, Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
-            Next
-        Finally
-            menu.Close()
-        End Try
+        FormMainTests.WithIni("JAPANESE", "",
+            Sub()
+                Dim menu As New FormMain
+                menu.Show()
+                Try
+                    For Each btn In {menu.btnRadius, menu.btnCalc, menu.btnInR, menu.btnInRB, menu.btnVslotR}
+                        Dim d = Dialogs.Run(Sub() btn.PerformClick())
+                        Assert.Equal({"正常なKadomen_UserMath.dllファイルがありません。"}, d.Messages)
+                        Assert.Empty(d.Forms)
+                        Assert.Equal({"FormMain"}, Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
+                    Next
+                Finally
+                    menu.Close()
+                End Try
+            End Sub)
     End Sub
 
     <Fact>
@@ -69,4 +75,7 @@ Public Class LicenceTests
         End Try
     End Sub
 
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Lang.Dispose()
+    End Sub
 End Class

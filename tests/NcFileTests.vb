@@ -1,6 +1,9 @@
 Imports Kadomen_UserMath
 
 Public Class NcFileTests
+    Implements IDisposable
+
+    Private ReadOnly Lang As New Language(False)
     Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "NcFileTests")
 
     Private Function Nc(ParamArray lines() As String) As String
@@ -71,7 +74,10 @@ Public Class NcFileTests
             f.LblFile.Text = "test.nc"
             Dialogs.Run(Sub() f.ShowDialog(), onForm:=Sub(x) shown.AddRange({f.LblFile.Text, f.LblRapid.Text, f.LblCut.Text, f.LblTotal.Text}))
         Next
-        CommonModule.English = False
         Assert.Equal({"test.nc", "0.10 分", "2.00 分", "2.10 分", "test.nc", "0.10 min", "2.00 min", "2.10 min"}, shown)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Lang.Dispose()
     End Sub
 End Class

@@ -5,7 +5,7 @@ Public Module ScreenButtons
 
     ''' <summary>
     ''' Each button opens a viewer of the given type over File10 from its own program and paints it
-    ''' with no message; File10 holds the records given beside the button.
+    ''' with no message; File10 holds the records given beside the button. The program's File10 is put back.
     ''' </summary>
     Public Sub CheckViewers(ByVal viewer As Type, ByVal ParamArray buttons() As (Button, String))
         Dim shown As Form = Nothing, file10 = ""
@@ -13,11 +13,17 @@ Public Module ScreenButtons
                                            shown = v : v.Refresh() : Application.DoEvents()
                                            file10 = File.ReadAllText(Path.Combine(Curdr, "File10")).Replace(vbLf, "|")
                                        End Sub
-        For Each b In buttons
-            Assert.Empty(Dialogs.Run(AddressOf b.Item1.PerformClick, onForm:=paint).Messages)
-            Assert.IsType(viewer, shown)
-            Assert.Contains(b.Item2, file10)
-        Next
+        Dim kept = Path.Combine(Application.StartupPath, "File10")
+        Dim old = If(File.Exists(kept), File.ReadAllBytes(kept), Nothing)
+        Try
+            For Each b In buttons
+                Assert.Empty(Dialogs.Run(AddressOf b.Item1.PerformClick, onForm:=paint).Messages)
+                Assert.IsType(viewer, shown)
+                Assert.Contains(b.Item2, file10)
+            Next
+        Finally
+            If old Is Nothing Then File.Delete(kept) Else File.WriteAllBytes(kept, old)
+        End Try
     End Sub
 
     ''' <summary>Each TIME names its program and shows rapid + cutting = total.</summary>
