@@ -71,15 +71,12 @@ Public Class FormDInsideRTests
         ' FormDInside writes rapid Z, depth, widths, angle, radius and Y start and end as lines
         ' 9 to 16; the tool and cutting boxes stay as they are.
         Dim ini = Path.Combine(Curdr, "DRInside.ini")
-        Dim old = If(File.Exists(ini), File.ReadAllBytes(ini), Nothing)
-        Try
+        Keeping(Sub()
             File.WriteAllLines(ini, Enumerable.Range(1, 22).Select(Function(i) CStr(i)))
             F.btnReadData.PerformClick()
             Assert.Equal({"9", "10", "11", "12", "13", "14", "15", "16", "6", "500"},
                          {F.txtZrapid, F.txtDepth, F.txtHaba1, F.txtHaba2, F.txtAng, F.txtRad, F.txtYstart, F.txtYend, F.txtDia, F.txtFeed}.Select(Function(t) t.Text))
-        Finally
-            If old Is Nothing Then File.Delete(ini) Else File.WriteAllBytes(ini, old)
-        End Try
+        End Sub, "DRInside.ini")
     End Sub
 
     <Fact>
@@ -150,9 +147,7 @@ Public Class FormDInsideRTests
 
     <Fact>
     Public Sub ValuesAreSavedOnCloseAndReadBackOnOpen()
-        Dim ini = Path.Combine(Application.StartupPath, "DRInsideR.ini")
-        Dim old = If(File.Exists(ini), File.ReadAllBytes(ini), Nothing)
-        Try
+        Keeping(Sub()
             F.txtRad.Text = "7.5"
             F.txtFile2.Text = "chk.nc"
             F.RdoBtn2way.Checked = True
@@ -167,8 +162,6 @@ Public Class FormDInsideRTests
                 Assert.True(g.RdoBtnYes.Checked)
                 Assert.True(g.RdoBtn2way.Checked)
             End Using
-        Finally
-            If old Is Nothing Then File.Delete(ini) Else File.WriteAllBytes(ini, old)
-        End Try
+        End Sub, "DRInsideR.ini")
     End Sub
 End Class

@@ -157,9 +157,7 @@ Public Class FormDInsideTests
 
     <Fact>
     Public Sub ValuesAreSavedOnCloseAndReadOnOpen()
-        Dim ini = Path.Combine(Application.StartupPath, "DRInside.ini")
-        Dim old = If(File.Exists(ini), File.ReadAllBytes(ini), Nothing)
-        Try
+        Keeping(Sub()
             Dim f = Open({"6", "7", "15", "8", "45", "2", "-1", "40", "8", "0.5", "350", "2500", "2", "2.5", "0.5", "0.1"})
             f.RdoBtn1way.Checked = True : f.RdoBtnYes.Checked = True
             Dim saved = Boxes(f).Select(Function(b) b.Text).ToArray()
@@ -174,9 +172,7 @@ Public Class FormDInsideTests
             h.Show()
             Assert.True(h.RdoBtn2way.Checked And h.RdoBtnNo.Checked)
             h.Close()
-        Finally
-            If old Is Nothing Then File.Delete(ini) Else File.WriteAllBytes(ini, old)
-        End Try
+        End Sub, "DRInside.ini")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -5,17 +5,11 @@ Public Class FormMainTests
 
     ''' <summary>Runs a test with its own Language.ini and Parameter.ini, and puts the shipped ones back.</summary>
     Friend Shared Sub WithIni(ByVal language As String, ByVal parameter As String, ByVal act As Action)
-        Dim dir = Application.StartupPath
-        Dim saved = {"Language.ini", "Parameter.ini"}.ToDictionary(Function(n) n, Function(n) If(File.Exists(Path.Combine(dir, n)), File.ReadAllText(Path.Combine(dir, n)), Nothing))
-        Try
-            File.WriteAllText(Path.Combine(dir, "Language.ini"), language)
-            File.WriteAllText(Path.Combine(dir, "Parameter.ini"), parameter)
-            act()
-        Finally
-            For Each kv In saved
-                If kv.Value IsNot Nothing Then File.WriteAllText(Path.Combine(dir, kv.Key), kv.Value) Else File.Delete(Path.Combine(dir, kv.Key))
-            Next
-        End Try
+        Keeping(Sub()
+                    File.WriteAllText(Path.Combine(Application.StartupPath, "Language.ini"), language)
+                    File.WriteAllText(Path.Combine(Application.StartupPath, "Parameter.ini"), parameter)
+                    act()
+                End Sub, "Language.ini", "Parameter.ini")
     End Sub
 
     <Fact>

@@ -112,9 +112,7 @@ Public Class FormRadiusTests
 
     <Fact>
     Public Sub ValuesAreSavedOnCloseAndReadOnOpen()
-        Dim ini = Path.Combine(Application.StartupPath, "KadoMentori.ini")
-        Dim old = If(File.Exists(ini), File.ReadAllBytes(ini), Nothing)
-        Try
+        Keeping(Sub()
             Dim f = Open({"6", "30", "-0.3", "-2", "-4", "44", "8", "0.5", "450", "2500", "0.4", "1", "1.2", "0.1", "1.5"})
             f.RdoBtn1way.Checked = True : f.RdoBtnYes.Checked = True
             Dim saved = Boxes(f).Select(Function(b) b.Text).ToArray()
@@ -129,9 +127,7 @@ Public Class FormRadiusTests
             h.Show()
             Assert.True(h.RdoBtn2way.Checked And h.RdoBtnNo.Checked)
             h.Close()
-        Finally
-            If old Is Nothing Then File.Delete(ini) Else File.WriteAllBytes(ini, old)
-        End Try
+        End Sub, "KadoMentori.ini")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

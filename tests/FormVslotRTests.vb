@@ -161,9 +161,7 @@ Public Class FormVslotRTests
 
     <Fact>
     Public Sub ValuesAreSavedOnCloseAndReadBackOnOpen()
-        Dim ini = Path.Combine(Application.StartupPath, "VslotR.ini")
-        Dim old = If(File.Exists(ini), File.ReadAllBytes(ini), Nothing)
-        Try
+        Keeping(Sub()
             F.txtVmizoZ.Text = "17.5"
             F.rdbOutside.Checked = True
             F.RdoBtnNo.Checked = True
@@ -176,8 +174,6 @@ Public Class FormVslotRTests
                 Assert.True(g.rdbOutside.Checked)
                 Assert.True(g.RdoBtnNo.Checked)
             End Using
-        Finally
-            If old Is Nothing Then File.Delete(ini) Else File.WriteAllBytes(ini, old)
-        End Try
+        End Sub, "VslotR.ini")
     End Sub
 End Class

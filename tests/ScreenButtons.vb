@@ -13,17 +13,13 @@ Public Module ScreenButtons
                                            shown = v : v.Refresh() : Application.DoEvents()
                                            file10 = File.ReadAllText(Path.Combine(Curdr, "File10")).Replace(vbLf, "|")
                                        End Sub
-        Dim kept = Path.Combine(Application.StartupPath, "File10")
-        Dim old = If(File.Exists(kept), File.ReadAllBytes(kept), Nothing)
-        Try
+        Keeping(Sub()
             For Each b In buttons
                 Assert.Empty(Dialogs.Run(AddressOf b.Item1.PerformClick, onForm:=paint).Messages)
                 Assert.IsType(viewer, shown)
                 Assert.Contains(b.Item2, file10)
             Next
-        Finally
-            If old Is Nothing Then File.Delete(kept) Else File.WriteAllBytes(kept, old)
-        End Try
+        End Sub, "File10")
     End Sub
 
     ''' <summary>Each TIME names its program and shows rapid + cutting = total.</summary>
