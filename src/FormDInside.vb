@@ -49,6 +49,8 @@ Public Class FormDInside
             Return (False)
         End If
 
+        ' Text that is not a number throws on conversion; the Catch at the end shows it.
+        Try
         CutterD = txtDia.Text
         If CutterD <= 0 Then
             If English = True Then
@@ -256,12 +258,17 @@ Public Class FormDInside
         FilePath3 = txtDir.Text + "\" + txtFile3.Text
         CommonModule.Kozai = New Box(-LengX - 20, StartY, 0, EndY)
         Return (True)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return (False)
+        End Try
 
     End Function
 
     Private Sub btnExe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExe.Click
         Dim XF As Double
         Dim YF As Double
+        Dim fl As System.IO.StreamWriter = Nothing
         Try
             If analysis() = False Then
                 Return
@@ -282,7 +289,7 @@ Public Class FormDInside
                 End If
             End If
             ' StreamWriter creates the file or truncates an existing one.
-            Dim fl As New System.IO.StreamWriter(FilePath)
+            fl = New System.IO.StreamWriter(FilePath)
 
             Dim i As Double
             Dim j As Double
@@ -385,8 +392,9 @@ Public Class FormDInside
                 y = 1
                 s = o - r
                 ' The 0.01 tolerance keeps the last pass from being dropped, since it lands on m
-                ' only up to rounding.
-                Do Until s + 0.01 < m
+                ' only up to rounding. When o is already at or past m, r is not positive and the
+                ' row is the one pass at m.
+                Do Until s + 0.01 < m Or (r <= 0 And y > 1)
                     If way = 1 Then
                         fl.WriteLine("G00X" & Format(s, "0.000") & "Y" & Format(StartY, "0.000"))
                         ' The rapid stops 10 above the cut level, and the plunge is made at feed.
@@ -473,7 +481,7 @@ Public Class FormDInside
                     x = 1
                     y = 1
                     s = o - r
-                    Do Until s + 0.01 < m
+                    Do Until s + 0.01 < m Or (r <= 0 And y > 1)
                         If way = 1 Then
                             fl.WriteLine("G00X" & Format(s, "0.000") & "Y" & Format(StartY, "0.000"))
                             fl.WriteLine("G00Z" & Format(n + 10, "0.000"))
@@ -522,7 +530,7 @@ Public Class FormDInside
                 x = 1
                 y = 1
                 s = o - r
-                Do Until s + 0.01 < m
+                Do Until s + 0.01 < m Or (r <= 0 And y > 1)
                     If way = 1 Then
                         fl.WriteLine("G00X" & Format(s, "0.000") & "Y" & Format(StartY, "0.000"))
                         fl.WriteLine("G00Z" & Format(n + 10, "0.000"))
@@ -619,7 +627,7 @@ Public Class FormDInside
             x = 1
             y = 1
             s = o - r
-            Do Until s + 0.01 < m
+            Do Until s + 0.01 < m Or (r <= 0 And y > 1)
                 If way = 1 Then
                     fl.WriteLine("G00X" & Format(s, "0.000") & "Y" & Format(StartY, "0.000"))
                     fl.WriteLine("G00Z" & Format(n + 10, "0.000"))
@@ -732,7 +740,7 @@ Public Class FormDInside
             x = 1
             y = 1
             s = o - r
-            Do Until s + 0.01 < m
+            Do Until s + 0.01 < m Or (r <= 0 And y > 1)
                 If way = 1 Then
                     fl.WriteLine("G00X" & Format(s, "0.000") & "Y" & Format(StartY, "0.000"))
                     fl.WriteLine("G00Z" & Format(n + 10, "0.000"))
@@ -775,6 +783,12 @@ Public Class FormDInside
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            ' Closing releases the file. It writes out what is left first, which can fail again
+            ' as just shown.
+            Try
+                If fl IsNot Nothing Then fl.Close()
+            Catch
+            End Try
         End Try
 
     End Sub
@@ -847,7 +861,7 @@ Public Class FormDInside
         flgDinside = True
         Try
             If System.IO.File.Exists(Curdr & "\DRInside.ini") = True Then
-                Dim reader As New System.IO.StreamReader(Curdr & "\DRInside.ini")
+                Using reader As New System.IO.StreamReader(Curdr & "\DRInside.ini")
                 txtDia.Text = reader.ReadLine
                 txtCornerR.Text = reader.ReadLine
                 txtFeed.Text = reader.ReadLine
@@ -882,7 +896,7 @@ Public Class FormDInside
                 Else
                     RdoBtn2way.Checked = True
                 End If
-                reader.Close()
+                End Using
             End If
 
             If English = True Then
@@ -1129,6 +1143,7 @@ Public Class FormDInside
     ''' 20 and L 45 give K 10.
     ''' </summary>
     Private Sub CheckData()
+        Try
         If CheckFukasa() = False Then
             Return
         End If
@@ -1196,6 +1211,9 @@ Public Class FormDInside
             x = LengX2 + Depth / Math.Tan(AngR)
             txtHaba1.Text = Format(x, "0.00000")
         End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 

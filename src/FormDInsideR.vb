@@ -6,8 +6,7 @@ Public Class FormDInsideR
 
     ''' <summary>
     ''' Checks every field and fills the shared values that the writers and viewers read. It returns
-    ''' False after showing a message. Non-numeric text throws from CDbl or CInt instead of
-    ''' returning False.
+    ''' False after showing a message, also when CDbl or CInt throws on non-numeric text.
     ''' </summary>
     Private Function analysis()
         'データの定義域チェック
@@ -24,6 +23,7 @@ Public Class FormDInsideR
             Return False
         End If
 
+        Try
         CutterD = CDbl(txtDia.Text)
         If CutterD <= 0 Then
             If English Then
@@ -197,6 +197,10 @@ Public Class FormDInsideR
         Kozai = New Box(-LengX - 20, StartY, 0, EndY)
 
         Return True
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return False
+        End Try
     End Function
 
     Private Sub btnExe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExe.Click
@@ -206,6 +210,7 @@ Public Class FormDInsideR
         Dim fm, fx, nm, nx As Double
         Dim j, tN As Integer
         Dim cost(6) As Double
+        Dim Writer As StreamWriter = Nothing
         Try
 
             If Not analysis() Then Return
@@ -225,7 +230,7 @@ Public Class FormDInsideR
 
 
             '斜め用パラメータ計算
-            Dim Writer As New StreamWriter(FilePath)
+            Writer = New StreamWriter(FilePath)
             ' CutterR is the ball radius grown by the stock. Every path keeps the ball centre this
             ' far from the wall or arc, while programmed Z is the tip, one CutR2 below the centre.
             CutterR = CutR2 + NokosiRyo
@@ -390,7 +395,15 @@ Public Class FormDInsideR
                     Writer.WriteLine("G01Y" + Format(EndY, "0.000"))
                     Writer.WriteLine("G00Z" + Format(RapidZ, "0.000"))
                 Else
-                    Writer.WriteLine("G01X" + Format(XCut, "0.000") + "Z" + Format(ZCut, "0.000"))
+                    ' With no arc step before it, this pass plunges at the Y start like the first
+                    ' pass of the loop.
+                    If cnt = 1 Then
+                        Writer.WriteLine("G00X" + Format(XCut, "0.000") + "Y" + Format(StartY, "0.000"))
+                        Writer.WriteLine("G00Z" + Format(ZCut + 10, "0.000"))
+                        Writer.WriteLine("G01Z" + Format(ZCut, "0.000"))
+                    Else
+                        Writer.WriteLine("G01X" + Format(XCut, "0.000") + "Z" + Format(ZCut, "0.000"))
+                    End If
                     If flgC > 0 Then
                         Writer.WriteLine("G01Y" + Format(EndY, "0.000"))
                     Else
@@ -501,6 +514,12 @@ Public Class FormDInsideR
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            ' Closing releases the file. It writes out what is left first, which can fail again
+            ' as just shown.
+            Try
+                If Writer IsNot Nothing Then Writer.Close()
+            Catch
+            End Try
         End Try
     End Sub
 
@@ -568,7 +587,7 @@ Public Class FormDInsideR
         ' フォームの初期データ取り込み
         Try
             If File.Exists(CommonModule.Curdr + "\DRInsideR.ini") Then
-                Dim sr As New StreamReader(CommonModule.Curdr + "\DRInsideR.ini")
+                Using sr As New StreamReader(CommonModule.Curdr + "\DRInsideR.ini")
                 txtDia.Text = sr.ReadLine
                 txtFeed.Text = sr.ReadLine
                 txtSpeed.Text = sr.ReadLine
@@ -599,7 +618,7 @@ Public Class FormDInsideR
                 Else
                     RdoBtn2way.Checked = True
                 End If
-                sr.Close()
+                End Using
             End If
 
             If English Then
@@ -777,6 +796,7 @@ Public Class FormDInsideR
     ''' </summary>
     Private Sub CheckData()
         Dim x As Double
+        Try
         If Not CheckFukasa() Then Exit Sub
         If txtHaba1.Text <> "" And txtAng.Text <> "" Then
             LengX = CDbl(txtHaba1.Text)
@@ -838,6 +858,9 @@ Public Class FormDInsideR
             x = LengX2 + Depth / Math.Tan(AngR)
             txtHaba1.Text = Format(x, "0.00000")
         End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 

@@ -33,7 +33,7 @@ Public Class FormGraphMenInside
 
         myPen.Color = Color.Magenta
         myPen.Width = 2
-        myPenC = New Pen(Color.Magenta, 2)
+        myPenC.Color = Color.Magenta : myPenC.Width = 2
         For Each y As Double In {StartY, EndY}
             For i As Integer = 0 To 3
                 ' PntR から床までは円弧
@@ -50,6 +50,6 @@ Public Class FormGraphMenInside
         For i As Integer = 1 To 4
             GoLinL(lines(i), 0, 0)
         Next
-        myPenC = New Pen(Color.Yellow, 1)
+        myPenC.Color = Color.Yellow : myPenC.Width = 1
     End Sub
 End Class

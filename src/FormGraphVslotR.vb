@@ -233,7 +233,7 @@ Public Class FormGraphVslotR
 
         '******************* 目の描画  ************************************
 
-        myPenC = New Pen(Color.Magenta, 2)
+        myPenC.Color = Color.Magenta : myPenC.Width = 2
 
         Jpar(1) = 0
         Jpar(2) = StartY
@@ -272,7 +272,7 @@ Public Class FormGraphVslotR
 
         GoLinL(lines(1), 0, 0)
         GoLinL(lines(3), 0, 0)
-        myPenC = New Pen(Color.Yellow, 1)
+        myPenC.Color = Color.Yellow : myPenC.Width = 1
     End Sub
 
     ''' <summary>
@@ -288,7 +288,7 @@ Public Class FormGraphVslotR
         Dim par(10) As Double
         Dim parc(3) As Double
 
-        Ssr = New StreamReader(Curdr & "\File10")
+        Using Ssr As New StreamReader(Curdr & "\File10")
 
         myPen.color = Color.Cyan
         myPen.width = 1
@@ -332,7 +332,7 @@ Public Class FormGraphVslotR
             End If
 
         Loop While imk IsNot Nothing
-        Ssr.Close()
+        End Using
 
     End Sub
     ''' <summary>
@@ -510,8 +510,8 @@ Public Class FormGraphVslotR
     End Sub
 
     ''' <summary>
-    ''' The start point is stored for any button, but only the left button starts a drag. Screen
-    ''' coordinates are used because DrawReversibleFrame draws in screen space.
+    ''' The start point is stored and the end point cleared for any button, but only the left button
+    ''' starts a drag. Screen coordinates are used because DrawReversibleFrame draws in screen space.
     ''' </summary>
     Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         Dim objCtl As System.Windows.Forms.Control
@@ -520,6 +520,7 @@ Public Class FormGraphVslotR
         End If
         objCtl = CType(sender, System.Windows.Forms.Control)
         startPoint = objCtl.PointToScreen(New Point(e.X, e.Y))   '//ドラッグ開始座標を格納
+        endPoint = New Point(0, 0)
     End Sub
     '//MouseMoveイベントのイベントハンドラ
     Private Sub PictureBox1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
@@ -572,8 +573,8 @@ Public Class FormGraphVslotR
             ' The larger of the two ratios is kept, so the whole dragged rectangle fits. Example:
             ' a 900x700 box and a 300x140 drag give 0.333 and 0.2, so Scal grows threefold.
             Pwidth = Me.PictureBox1.Width : Pheight = Me.PictureBox1.Height : ix = Pwidth / 2 : iy = Pheight / 2 'PictureBox1の幅と高さ
-            scale1 = (Pos2.X - Pos1.X) / Pwidth  'X軸の倍率
-            scale2 = (Pos2.Y - Pos1.Y) / Pheight  'Y軸の倍率
+            scale1 = Math.Abs(Pos2.X - Pos1.X) / Pwidth  'X軸の倍率
+            scale2 = Math.Abs(Pos2.Y - Pos1.Y) / Pheight  'Y軸の倍率
             If scale1 > scale2 Then  'X軸の倍率とY軸の倍率を比較して小さい方を採用
                 scal1 = scale1
             Else

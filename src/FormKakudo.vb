@@ -81,9 +81,14 @@ Public Class FormKakudo
         Dim Tate_txt As Double
         Dim Yoko_txt As Double
 
-        Angle_txt = CDbl(TxtAngle.Text)
-        Tate_txt = CDbl(TxtTate.Text)
-        Yoko_txt = CDbl(TxtYoko.Text)
+        Try
+            Angle_txt = CDbl(TxtAngle.Text)
+            Tate_txt = CDbl(TxtTate.Text)
+            Yoko_txt = CDbl(TxtYoko.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
 
         '角度チェック
         If Angle_txt <= 0 Or Angle_txt >= 90 Then

@@ -67,6 +67,7 @@ Public Class FormMain
 
         ' Writes the six settings in the same order Load reads them. Both sides must change
         ' together, or every value after the change is read into the wrong setting.
+        If objMutex Is Nothing Then Exit Sub
         Dim sw As New StreamWriter(Curdr & "\Parameter.ini")
 
         sw.WriteLine(UseEditor)
@@ -95,7 +96,10 @@ Public Class FormMain
             Else
                 MessageBox.Show("すでにアプリケーションが起動しています。")
             End If
+            ' This copy holds no mutex and has read no settings, so closing saves nothing.
+            objMutex = Nothing
             Me.Close()
+            Exit Sub
 
         End If
 

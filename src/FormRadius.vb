@@ -29,8 +29,9 @@ Public Class FormRadius
             Exit Function
         End If
 
-        ' CDbl throws InvalidCastException on text that is not a number. btnExe shows it through
-        ' its Catch; the display and time handlers call analysis outside any Try.
+        ' CDbl throws InvalidCastException on text that is not a number. The Catch at the end
+        ' shows it and returns False, so every button that calls analysis stops there.
+        Try
         RapidZ = CDbl(txtZrapid.Text)
         AngD = CDbl(txtAngD.Text)
         ' Both ends are excluded because SinG or SinG2 would be 0 there, and the XZdist divisions
@@ -169,11 +170,16 @@ Public Class FormRadius
         FilePath2 = txtDir.Text & "\" & txtFile2.Text                    '出力ファイル名
 
         analysis = True
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            analysis = False
+        End Try
 
 
     End Function
 
     Private Sub btnExe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExe.Click
+        Dim NCFile As System.IO.StreamWriter = Nothing
 
         Try
 
@@ -193,7 +199,7 @@ Public Class FormRadius
             End If
 
             ' An existing file at this path is replaced.
-            Dim NCFile As New System.IO.StreamWriter(FilePath)
+            NCFile = New System.IO.StreamWriter(FilePath)
 
             Dim HikonoBunkatu As Double
             HikonoBunkatu = CutR2 / NokosiRyo                    '引き残し分割
@@ -427,6 +433,12 @@ Public Class FormRadius
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            ' Closing releases the file. It writes out what is left first, which can fail again
+            ' as just shown.
+            Try
+                If NCFile IsNot Nothing Then NCFile.Close()
+            Catch
+            End Try
         End Try
 
     End Sub
@@ -508,7 +520,7 @@ Public Class FormRadius
                 ' A shorter file returns Nothing for the missing lines: those boxes are left empty
                 ' and the radio buttons fall back to No and 2way. A non-numeric flag line throws,
                 ' and the Catch then skips the English captions below.
-                Dim sns As New System.IO.StreamReader(Curdr & "\KadoMentori.ini")
+                Using sns As New System.IO.StreamReader(Curdr & "\KadoMentori.ini")
 
                 txtAngD.Text = sns.ReadLine()
                 txtDia.Text = sns.ReadLine
@@ -541,7 +553,7 @@ Public Class FormRadius
                     RdoBtn2way.Checked = True
                 End If
 
-                sns.Close()
+                End Using
             End If
 
             If English = True Then

@@ -6,7 +6,7 @@ Public Class FormVslotR
     ''' <summary>
     ''' Validates the form, derives the missing V-slot values and loads the shared module variables
     ''' used by the writers, previews and time estimate. It returns False after showing a message
-    ''' for the first failing check. Non-numeric text makes CDbl or CInt throw instead.
+    ''' for the first failing check, or for non-numeric text that makes CDbl or CInt throw.
     ''' </summary>
     Private Function analysis()
 
@@ -39,6 +39,7 @@ Public Class FormVslotR
             analysis = False
             Exit Function
         Else
+            Try
             Dim iFlg1, iFlg2 As Integer
             ' When both fields of a pair are filled, center depth wins here and angle wins below.
             ' The other field is then overwritten with the derived value, even if a later check
@@ -255,6 +256,10 @@ Public Class FormVslotR
             ' Y.
             Kozai = New Box(-Vhaba2 - 25, StartY, Vhaba2 + 25, EndY)
             analysis = True
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                analysis = False
+            End Try
 
         End If
 
@@ -276,6 +281,7 @@ Public Class FormVslotR
         Dim XS, ZS, Yp, Xp As Double
         Dim NN, XStart As Double
         Dim Z1, Z2, XX As Double
+        Dim nc As System.IO.StreamWriter = Nothing
         Try
             If Not analysis() Then Exit Sub
             ' One prompt covers both files, and OK overwrites both.
@@ -294,7 +300,7 @@ Public Class FormVslotR
             End If
 
 
-            Dim nc As New System.IO.StreamWriter(FilePath)
+            nc = New System.IO.StreamWriter(FilePath)
             nc.WriteLine("%")
             nc.WriteLine("(V SLOT BALL)")
             nc.WriteLine("(BALL " & Format(CutterD, "0.00") & " PAI " & Format(NokosiRyo, "0.00") & " REMAINDER)")
@@ -751,6 +757,12 @@ Public Class FormVslotR
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            ' Closing releases the file. It writes out what is left first, which can fail again
+            ' as just shown.
+            Try
+                If nc IsNot Nothing Then nc.Close()
+            Catch
+            End Try
         End Try
 
     End Sub
@@ -817,7 +829,7 @@ Public Class FormVslotR
             ' A missing file leaves the designer defaults, and lines are read in the order
             ' FormBall_FormClosing writes them.
             If System.IO.File.Exists(Curdr & "\VslotR.ini") Then
-                Dim inifile As System.IO.StreamReader = New System.IO.StreamReader(Curdr & "\VslotR.ini")
+                Using inifile As System.IO.StreamReader = New System.IO.StreamReader(Curdr & "\VslotR.ini")
                 txtDia.Text = inifile.ReadLine()
                 txtFeed.Text = inifile.ReadLine()
                 txtSpeed.Text = inifile.ReadLine()
@@ -849,7 +861,7 @@ Public Class FormVslotR
                 Else
                     rdbOutside.Checked = True
                 End If
-                inifile.Close()
+                End Using
             End If
             ' Labels switch to English after the saved values are loaded.
             If English Then

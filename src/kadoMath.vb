@@ -56,7 +56,6 @@ Public Module kadoMath
     Public myPen As New Pen(Color.White, 1)
     Public myPenC As New Pen(Color.Yellow, 1)
     Public myPenD As New Pen(Color.Yellow, 1)
-    Public Ssr As StreamReader
     Public Scal, xp, yp As Double
     Public Area1(6) As Double
     Public bxy(3) As Double

@@ -99,6 +99,18 @@ Public Class FormDInsideRTests
     End Sub
 
     <Fact>
+    Public Sub TwoWayWithASingleArcStepPlungesForTheBottomPass()
+        ' A 3 mm interval on the R5 corner at 45 degrees rounds to one arc step, so the bottom
+        ' pass is the first of the arc section.
+        F.txtZkirikomi.Text = "3"
+        F.RdoBtn2way.Checked = True
+        Start()
+        Dim nc = Lines("a.nc")
+        Assert.Equal({"( ----------------- R CUT ------------------ )", "G00X-17.929Y0.000", "G00Z0.000", "G01Z-10.000", "G01Y100.000", "G00Z50.000"},
+                     nc.SkipWhile(Function(l) Not l.Contains("R CUT")).Take(6))
+    End Sub
+
+    <Fact>
     Public Sub EachInputRuleGivesItsMessageAndWritesNothing()
         Dim cases = {(F.txtFile2, "", "空白の項目があります。空白を埋めてください。"),
                      (F.txtDia, "0", "工具径が入っていないか、マイナスの値が入っています。"),
@@ -134,6 +146,8 @@ Public Class FormDInsideRTests
         F.txtHaba1.Text = "" : F.txtAng.Text = "60"
         leave(F.txtHaba2)
         Assert.Equal("25.77350", F.txtHaba1.Text)
+        F.txtHaba1.Text = "2O"
+        Assert.Contains("2O", Assert.Single(Dialogs.Run(Sub() leave(F.txtHaba1)).Messages))
         F.txtDepth.Text = ""
         Assert.Equal({"先に深さを入れて下さい。"}, Dialogs.Run(Sub() leave(F.txtHaba1)).Messages)
     End Sub

@@ -100,6 +100,20 @@ Public Class FormDInsideTests
     End Sub
 
     <Fact>
+    Public Sub AFloorNarrowerThanTheToolGetsOnePassAtTheFloor()
+        ' Lower width 1 with an R5 corner under a tool of 10 with corner 1 and a 1 mm step: the
+        ' corner centre reaches the floor at axis -1 + 5(sin45 + cos45 - 1) + 4 = 5.071, past the
+        ' row start o = 5, so the floor level of roughing and the floor finish are one pass each.
+        Dim f = Open({"5", "10", "11", "1", "45", "5", "0", "50", "10", "1", "400", "2000", "3", "3.2", "1", "0"})
+        f.RdoBtn1way.Checked = True : f.RdoBtnNo.Checked = True
+        Assert.Equal({"完了！"}, Dialogs.Run(Sub() f.btnExe.PerformClick()).Messages)
+        Assert.Contains("G01Y50.000|G00Z5.000|G00X5.071Y0.000|G00Z0.000|G01Z-10.000|G01Y50.000|G00Z5.000|( ----------------- R REVISION",
+                        String.Join("|", Nc("rough.nc")))
+        Assert.Contains("M03|G00X5.071Y0.000|G00Z0.000|G01Z-10.000|G01Y50.000|G00Z5.000|G00X0Y0|", String.Join("|", Nc("floor.nc")))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub EachInputRuleGivesItsMessage()
         Dim cases = {(8, "", "空白の項目があります。空白を埋めてください。"),
                      (8, "0", "工具径が入っていないか、マイナスの値が入っています。"),

@@ -106,6 +106,38 @@ Public Class FormMainTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ASecondCopyTellsTheFirstIsRunningAndLeavesTheSettingsAlone()
+        Dim parameter = "vi" & vbCrLf & "1" & vbCrLf & "2" & vbCrLf & "3" & vbCrLf & "4" & vbCrLf & "5" & vbCrLf
+        WithIni("JAPANESE", parameter,
+            Sub()
+                Curdr = Application.StartupPath
+                UseEditor = "" : FastX = 100 : FastY = 200 : FastZ = 300 : G00Hosei = 1 : G01Hosei = 1
+                ' This thread stands for the first copy and holds the program's mutex; the second
+                ' copy starts on a thread of its own.
+                Dim own As New Threading.Mutex(False, "KadoMentori"), mine As Boolean
+                Try
+                    mine = own.WaitOne(0)
+                Catch ex As Threading.AbandonedMutexException
+                    mine = True
+                End Try
+                Dim d As Dialogs = Nothing, shown As Boolean
+                Dim second As New Threading.Thread(Sub()
+                                                       Using menu As New FormMain
+                                                           d = Dialogs.Run(Sub() menu.Show())
+                                                           shown = menu.Visible
+                                                       End Using
+                                                   End Sub)
+                second.SetApartmentState(Threading.ApartmentState.STA)
+                second.Start() : second.Join()
+                If mine Then own.ReleaseMutex()
+                own.Dispose()
+                Assert.Equal({"すでにアプリケーションが起動しています。"}, d.Messages)
+                Assert.False(shown)
+                Assert.Equal(parameter, File.ReadAllText(Path.Combine(Curdr, "Parameter.ini")))
+            End Sub)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Lang.Dispose()
     End Sub

@@ -107,6 +107,13 @@ Public Class FormRadiusTests
                      Dialogs.Run(Sub()
                                      f.BtnDisp.PerformClick() : f.BtnDispCheck.PerformClick() : f.BtnTimeS.PerformClick()
                                  End Sub).Messages)
+        ' Text that is not a number is reported by every button that reads the boxes.
+        f.txtAngD.Text = "4S"
+        Dim said = Dialogs.Run(Sub()
+                                   f.BtnDisp.PerformClick() : f.BtnDispCheck.PerformClick() : f.BtnTimeS.PerformClick() : f.btnExe.PerformClick()
+                               End Sub).Messages
+        Assert.Equal(4, said.Count)
+        Assert.All(said, Sub(m) Assert.Contains("4S", m))
         f.Dispose()
     End Sub
 

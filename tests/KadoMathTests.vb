@@ -26,12 +26,14 @@ Public Class KadoMathTests
     End Sub
 
     <Fact>
-    Public Sub KakudoRefusesABlankAndAngle90()
+    Public Sub KakudoRefusesABlankAngle90AndText()
         Using f = Kakudo("30", "", "40")
             Dim d = Dialogs.Run(Sub() f.btnExe.PerformClick())
             f.TxtTate.Text = "20" : f.TxtAngle.Text = "90"
             d.Messages.AddRange(Dialogs.Run(Sub() f.btnExe.PerformClick()).Messages)
             Assert.Equal({"空白の項目があります。空白を埋めてください。", "角度は、０度と９０度の間で入れて下さい。"}, d.Messages)
+            f.TxtAngle.Text = "3O"
+            Assert.Contains("3O", Assert.Single(Dialogs.Run(Sub() f.btnExe.PerformClick()).Messages))
             Assert.Equal("右側　答え", f.LblRightX.Text)
         End Using
     End Sub
@@ -92,13 +94,18 @@ Public Class KadoMathTests
         End Using
     End Function
 
-    <Fact>
-    Public Sub ViewersDrawTheirOwnStockAndTitle()
+    ''' <summary>One rapid move in File10, in a folder of its own, for a viewer to draw.</summary>
+    Private Shared Sub OneMoveToView()
         Curdr = Path.Combine(Path.GetTempPath(), "KadoMathTests")
         Directory.CreateDirectory(Curdr)
         File.WriteAllText(Curdr & "/File10", "1012" & vbLf & "0 0 5 -5 20 5" & vbLf & "-9999" & vbLf)
         Area1 = {0, -5, 0, -6, 0, 20, 5}
         StartY = 0 : EndY = 20
+    End Sub
+
+    <Fact>
+    Public Sub ViewersDrawTheirOwnStockAndTitle()
+        OneMoveToView()
         Dim cIn, cMe As Color, tIn, tMe As String
 
         ' Inside R: wall from X -16 at Z 0 down to PntR (-12, -4).
@@ -120,6 +127,34 @@ Public Class KadoMathTests
         Assert.Empty(d.Messages)
         Assert.Equal({"斜め内側Ｒ面　描画　（　ピッチ　１０ｍｍ　）", "角面取り　描画　（　ピッチ　１０ｍｍ　）"}, {tIn, tMe})
         Assert.Equal({Color.Magenta.ToArgb(), Color.Magenta.ToArgb()}, {cIn.ToArgb(), cMe.ToArgb()})
+    End Sub
+
+    <Fact>
+    Public Sub ADraggedRectangleZoomsFromEitherCornerAndAPlainClickDoesNot()
+        OneMoveToView()
+        TanG = Math.Tan(Math.PI / 6) : LengX2 = -2 : Kozai = New Box(-36, 0, 0, 20)
+        Dim d = Dialogs.Run(Sub()
+            Using f As New FormGraphMentori
+                f.Show()
+                Dim mouse = Sub(what As String, x As Integer, y As Integer) GetType(Control).GetMethod("OnMouse" & what, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.PictureBox1, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+                Dim drag = Sub(x0 As Integer, y0 As Integer, x1 As Integer, y1 As Integer)
+                               mouse("Down", x0, y0) : mouse("Move", x1, y1) : mouse("Up", x1, y1)
+                           End Sub
+                Dim fit = Scal
+                drag(100, 100, 300, 250)
+                Dim zoomed = {Scal, xp, yp}
+                Assert.True(Scal > fit)
+                f.ToolXY.PerformClick()
+                drag(300, 250, 100, 100)
+                Assert.Equal(zoomed, {Scal, xp, yp})
+                f.ToolXY.PerformClick()
+                ' A drag under 10 pixels is ignored, and so is a click after it.
+                drag(100, 100, 105, 105)
+                mouse("Down", 300, 300) : mouse("Up", 300, 300)
+                Assert.Equal(fit, Scal)
+            End Using
+        End Sub)
+        Assert.Empty(d.Messages)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
