@@ -29,4 +29,15 @@ Public Module CommonModule
     Public PntR As New Pnt2D
     Public Kozai As New Box(0, 0, 0, 0)
 
+    ''' <summary>
+    ''' Releases a screen's NC file after an error while writing it. Closing writes out what is left
+    ''' first, which can fail again as the error just shown did, so that failure is dropped.
+    ''' </summary>
+    Public Sub CloseAfterError(ByVal writer As System.IO.StreamWriter)
+        Try
+            If writer IsNot Nothing Then writer.Close()
+        Catch
+        End Try
+    End Sub
+
 End Module

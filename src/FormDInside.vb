@@ -783,12 +783,7 @@ Public Class FormDInside
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
-            ' Closing releases the file. It writes out what is left first, which can fail again
-            ' as just shown.
-            Try
-                If fl IsNot Nothing Then fl.Close()
-            Catch
-            End Try
+            CloseAfterError(fl)
         End Try
 
     End Sub

@@ -514,12 +514,7 @@ Public Class FormDInsideR
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
-            ' Closing releases the file. It writes out what is left first, which can fail again
-            ' as just shown.
-            Try
-                If Writer IsNot Nothing Then Writer.Close()
-            Catch
-            End Try
+            CloseAfterError(Writer)
         End Try
     End Sub
 

@@ -433,12 +433,7 @@ Public Class FormRadius
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            ' Closing releases the file. It writes out what is left first, which can fail again
-            ' as just shown.
-            Try
-                If NCFile IsNot Nothing Then NCFile.Close()
-            Catch
-            End Try
+            CloseAfterError(NCFile)
         End Try
 
     End Sub

@@ -757,12 +757,7 @@ Public Class FormVslotR
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
-            ' Closing releases the file. It writes out what is left first, which can fail again
-            ' as just shown.
-            Try
-                If nc IsNot Nothing Then nc.Close()
-            Catch
-            End Try
+            CloseAfterError(nc)
         End Try
 
     End Sub

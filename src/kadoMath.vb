@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>A point in space.</summary>
 Public Class Pnt3D
     Public X, Y, Z As Double
