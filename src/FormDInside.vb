@@ -801,10 +801,10 @@ Public Class FormDInside
 
 
     ''' <summary>
-    ''' The ini line order must match FormRadius_Load: 20 text fields, then the G92 flag (1 or 0),
+    ''' The ini line order must match FormDInside_Load: 20 text fields, then the G92 flag (1 or 0),
     ''' then the direction (1 or 2).
     ''' </summary>
-    Private Sub FormRadius_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FormDInside_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         flgDinside = False
         Try
             Dim writer As New System.IO.StreamWriter(Curdr & "\DRInside.ini")
@@ -848,7 +848,7 @@ Public Class FormDInside
         End Try
     End Sub
 
-    Private Sub FormRadius_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormDInside_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' pai and Curdr must be set first, because analysis uses pai and the ini path is built
         ' from Curdr.
         pai = 3.141592653589793

@@ -529,11 +529,11 @@ Public Class FormDInsideR
         Me.Close()
     End Sub
 
-    Private Sub FormRadius_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormDInsideR_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         '  終了時にデータを書き残し
         CommonModule.flgDinsideR = False
         Try
-            ' The line order here must match FormRadius_Load, which reads the same 18 lines back
+            ' The line order here must match FormDInsideR_Load, which reads the same 18 lines back
             ' by position.
             Dim Writer As New StreamWriter(CommonModule.Curdr + "\DRInsideR.ini")
             Writer.WriteLine(txtDia.Text)
@@ -572,7 +572,7 @@ Public Class FormDInsideR
         End Try
     End Sub
 
-    Private Sub FormRadius_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormDInsideR_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' analysis and CheckData read pai, so it must be set before any button runs.
         CommonModule.pai = 3.141592653589793
         CommonModule.Curdr = Application.StartupPath

@@ -37,7 +37,7 @@ Public Class FormGraphVslotR
     ''' Flags and button check states are both set true so they agree. The XY view and its scale are
     ''' set before the first Paint.
     ''' </summary>
-    Private Sub FormGraphMentori_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormGraphVslotR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         icl = True
         ictr = True
         ixyz = True

@@ -11,12 +11,12 @@ Public Class FormMain
     End Sub
 
     Private Sub btnRadius_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRadius.Click
-        Dim FormRadus As New FormRadius
+        Dim Frm As New FormRadius
         '●ライセンスチェック
         If UserCheckRight() = False Then Exit Sub
 
         ' Modal, so the menu is blocked until this screen closes.
-        FormRadus.ShowDialog()
+        Frm.ShowDialog()
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click

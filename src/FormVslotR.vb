@@ -773,10 +773,10 @@ Public Class FormVslotR
         Me.Close()
     End Sub
 
-    Private Sub FormBall_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormVslotR_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' One value per line, kept beside the executable, with the last two lines holding the
-            ' radio states as 1 or 0. The order must match the reads in FormBall_Load.
+            ' radio states as 1 or 0. The order must match the reads in FormVslotR_Load.
             Dim inifile As System.IO.StreamWriter = New System.IO.StreamWriter(Curdr & "\VslotR.ini")
             inifile.WriteLine(txtDia.Text)
             inifile.WriteLine(txtFeed.Text)
@@ -818,11 +818,11 @@ Public Class FormVslotR
 
     End Sub
 
-    Private Sub FormBall_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormVslotR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Curdr = Application.StartupPath ' Current Directory
         Try
             ' A missing file leaves the designer defaults, and lines are read in the order
-            ' FormBall_FormClosing writes them.
+            ' FormVslotR_FormClosing writes them.
             If System.IO.File.Exists(Curdr & "\VslotR.ini") Then
                 Using inifile As System.IO.StreamReader = New System.IO.StreamReader(Curdr & "\VslotR.ini")
                 txtDia.Text = inifile.ReadLine()
