@@ -851,7 +851,7 @@ Public Class FormDInside
     Private Sub FormDInside_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' pai and Curdr must be set first, because analysis uses pai and the ini path is built
         ' from Curdr.
-        pai = 3.141592653589793
+        pai = Math.PI
         Curdr = System.Windows.Forms.Application.StartupPath
         flgDinside = True
         Try

@@ -574,7 +574,7 @@ Public Class FormDInsideR
 
     Private Sub FormDInsideR_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' analysis and CheckData read pai, so it must be set before any button runs.
-        CommonModule.pai = 3.141592653589793
+        CommonModule.pai = Math.PI
         CommonModule.Curdr = Application.StartupPath
 
         ' This flag is cleared again in FormClosing.

@@ -21,9 +21,9 @@ Public Class FormRadius
            txtDia.Text = "" Or txtCornerR.Text = "" Or txtFeed.Text = "" Or txtSpeed.Text = "" Or txtZkirikomi.Text = "" Or txtMiniHaba.Text = "" Or txtMaxHaba.Text = "" Or txtNokosi.Text = "" Or
            txtXNige.Text = "" Or txtDir.Text = "" Or txtFile.Text = "" Or txtFile2.Text = "" Then
             If English Then
-                MsgBox("Fill out the Blank.", 0 + 0, "Error!")
+                MsgBox("Fill out the Blank.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("空白の項目があります。空白を埋めてください。", 0 + 0, "エラー！")
+                MsgBox("空白の項目があります。空白を埋めてください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -38,9 +38,9 @@ Public Class FormRadius
         ' would give infinite or NaN values.
         If AngD <= 0 Or AngD >= 90 Then
             If English Then
-                MsgBox("Input Angle  0 < Angle < 90 Degree. ", 0 + 0, "Error!")
+                MsgBox("Input Angle  0 < Angle < 90 Degree. ", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("角度はプラスで ０°＜角度＜９０°の範囲で入力して下さい。", 0 + 0, "エラー！")
+                MsgBox("角度はプラスで ０°＜角度＜９０°の範囲で入力して下さい。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -51,9 +51,9 @@ Public Class FormRadius
         ' below LengX. Rapid 5, start 0, end -2 passes; a start of 0.5 fails.
         If RapidZ <= LengX Or LengX > 0 Or LengX <= LengX2 Then
             If English Then
-                MsgBox("Input　　Rapid move Z Height > 0 => Start Height > End Height .", 0 + 0, "Error!")
+                MsgBox("Input　　Rapid move Z Height > 0 => Start Height > End Height .", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("早送り高さ＞ ０ ＞＝角面高さ：始め＞角面高さ：終り　で入力してください。", 0 + 0, "エラー！")
+                MsgBox("早送り高さ＞ ０ ＞＝角面高さ：始め＞角面高さ：終り　で入力してください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -64,9 +64,9 @@ Public Class FormRadius
         CutterD = CDbl(txtDia.Text)
         If CutterD <= 0 Then
             If English Then
-                MsgBox("Cutter Diameter is 0 or Minus Value.", 0 + 0, "Error!")
+                MsgBox("Cutter Diameter is 0 or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("工具径が入っていないか、マイナスの値が入っています。", 0 + 0, "エラー！")
+                MsgBox("工具径が入っていないか、マイナスの値が入っています。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -76,9 +76,9 @@ Public Class FormRadius
         Corner = CDbl(txtCornerR.Text)                        'コーナーＲ
         If Corner <= 0 Then
             If English Then
-                MsgBox("Corner R is 0 or Minus Value.", 0 + 0, "Error!")
+                MsgBox("Corner R is 0 or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("コーナーＲが入っていないか、マイナスの値が入っています。", 0 + 0, "エラー！")
+                MsgBox("コーナーＲが入っていないか、マイナスの値が入っています。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -90,9 +90,9 @@ Public Class FormRadius
         Speed = CInt(txtSpeed.Text)
         If Feed <= 0 Or Speed <= 0 Then
             If English Then
-                MsgBox("Feed Rate or Spindle Speed is Zero, or Minus Value.", 0 + 0, "Error!")
+                MsgBox("Feed Rate or Spindle Speed is Zero, or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("送り速度、または回転数が、０かマイナスです。", 0 + 0, "エラー！")
+                MsgBox("送り速度、または回転数が、０かマイナスです。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -100,9 +100,9 @@ Public Class FormRadius
         Zkirikomi = CDbl(txtZkirikomi.Text)                    'Ｚ切り込み量
         If Zkirikomi <= 0 Then
             If English Then
-                MsgBox("Z Down Value is 0 or Minus Value.", 0 + 0, "Error!")
+                MsgBox("Z Down Value is 0 or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("Ｚ切り込み量が、０かマイナスです。", 0 + 0, "エラー！")
+                MsgBox("Ｚ切り込み量が、０かマイナスです。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -112,9 +112,9 @@ Public Class FormRadius
         ' Standard width must stay strictly below max width; the pass count logic depends on it.
         If Xkirikomi <= 0 Or Xkirikomi >= XMaxkiri Then
             If English Then
-                MsgBox("Input  0 < Standard Cutting Width < Limit Cutting Width", 0 + 0, "Error!")
+                MsgBox("Input  0 < Standard Cutting Width < Limit Cutting Width", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("０＜標準切削幅＜最大切削幅　で入力してください。", 0 + 0, "エラー！")
+                MsgBox("０＜標準切削幅＜最大切削幅　で入力してください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -125,9 +125,9 @@ Public Class FormRadius
         ' by that amount.
         If NokosiRyo < 0 Then
             If English Then
-                MsgBox("Remainder is Minus Value. Input Plus Value.", 0 + 0, "Error!")
+                MsgBox("Remainder is Minus Value. Input Plus Value.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("残し量に、マイナスの値が入っています。", 0 + 0, "エラー！")
+                MsgBox("残し量に、マイナスの値が入っています。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -135,9 +135,9 @@ Public Class FormRadius
         RapidXplus = CDbl(txtXNige.Text)
         If RapidXplus < 0 Then
             If English Then
-                MsgBox("X Distance from Material is 0 or Minus Value.", 0 + 0, "Error!")
+                MsgBox("X Distance from Material is 0 or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("Ｘ軸逃がし量が入っていないか、マイナス値が入っています。", 0 + 0, "エラー！")
+                MsgBox("Ｘ軸逃がし量が入っていないか、マイナス値が入っています。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -496,10 +496,10 @@ Public Class FormRadius
         Catch ex As Exception
             If English Then
                 MsgBox(Curdr + "KadoMentori.ini file is can't Write." & vbCrLf & ex.Message,
-                       0 + 0, "Error!")
+                       MsgBoxStyle.OkOnly, "Error!")
             Else
                 MsgBox(Curdr + "KadoMentori.iniファイルが書き込めません。" & vbCrLf & ex.Message,
-                       0 + 0, "エラー！")
+                       MsgBoxStyle.OkOnly, "エラー！")
             End If
         End Try
 
@@ -661,9 +661,9 @@ Public Class FormRadius
 
         If txtDir.Text = "" Or txtFile2.Text = "" Then
             If English Then
-                MsgBox("Fill out the Directory & FileName.", 0 + 0, "Error!")
+                MsgBox("Fill out the Directory & FileName.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("ディレクトリとファイル名を埋めてください。", 0 + 0, "エラー！")
+                MsgBox("ディレクトリとファイル名を埋めてください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             Exit Sub
         End If
@@ -678,9 +678,9 @@ Public Class FormRadius
 
         If txtDir.Text = "" Or txtFile.Text = "" Then
             If English Then
-                MsgBox("Fill out the Directory & FileName.", 0 + 0, "Error!")
+                MsgBox("Fill out the Directory & FileName.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("ディレクトリとファイル名を埋めてください。", 0 + 0, "エラー！")
+                MsgBox("ディレクトリとファイル名を埋めてください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             Exit Sub
         End If

@@ -29,17 +29,17 @@ Public Class FormSet
         If Not IsNumeric(txtFastX.Text) Or Not IsNumeric(txtFastY.Text) Or Not IsNumeric(txtFastZ.Text) Or
            Not IsNumeric(txtG00Hosei.Text) Or Not IsNumeric(txtG01Hosei.Text) Then
             If English Then
-                MsgBox("Input a number.", 0 + 0, "Error!")
+                MsgBox("Input a number.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("数値を入力してください。", 0 + 0, "エラー！")
+                MsgBox("数値を入力してください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             Exit Sub
         End If
         If CInt(txtFastX.Text) <= 0 Or CInt(txtFastY.Text) <= 0 Or CInt(txtFastZ.Text) <= 0 Then
             If English Then
-                MsgBox("Rapid rate is 0 or Minus Value.", 0 + 0, "Error!")
+                MsgBox("Rapid rate is 0 or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("早送り速度が、０かマイナスです。", 0 + 0, "エラー！")
+                MsgBox("早送り速度が、０かマイナスです。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             Exit Sub
         End If

@@ -16,25 +16,25 @@ Public Class FormVslotR
             Or txtFeedD.Text = "" Or txtZkirikomi.Text = "" _
             Or txtDir.Text = "" Or txtFile.Text = "" Or txtFile2.Text = "" Then
             If English Then
-                MsgBox("Fill out the Blank.", 0 + 0, "Error!")
+                MsgBox("Fill out the Blank.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("空白の項目があります。空白を埋めてください。", 0 + 0, "エラー！")
+                MsgBox("空白の項目があります。空白を埋めてください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
         ElseIf txtCenZ.Text = "" And txtVmizoZ.Text = "" Then
             If English Then
-                MsgBox("Input Depth of circle center or Depth of V slot edge.", 0 + 0, "Error!")
+                MsgBox("Input Depth of circle center or Depth of V slot edge.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("円の中心深さ　または　Ｖ溝角深さ　のどちらかを入力して下さい。", 0 + 0, "エラー！")
+                MsgBox("円の中心深さ　または　Ｖ溝角深さ　のどちらかを入力して下さい。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
         ElseIf txtAng.Text = "" And txtHaba.Text = "" Then
             If English Then
-                MsgBox("Input Angle or Width 0f V slot.", 0 + 0, "Error!")
+                MsgBox("Input Angle or Width 0f V slot.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("Ｖ溝の角度　または　Ｖ溝の幅　のどちらかを入力して下さい。", 0 + 0, "エラー！")
+                MsgBox("Ｖ溝の角度　または　Ｖ溝の幅　のどちらかを入力して下さい。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             analysis = False
             Exit Function
@@ -70,9 +70,9 @@ Public Class FormVslotR
             CutterD = CDbl(txtDia.Text)
             If CutterD <= 0 Then
                 If English Then
-                    MsgBox("Cutter Diameter is 0 or Minus Value.", 0 + 0, "Error!")
+                    MsgBox("Cutter Diameter is 0 or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
                 Else
-                    MsgBox("工具径が入っていないか、マイナスの値が入っています。", 0 + 0, "エラー！")
+                    MsgBox("工具径が入っていないか、マイナスの値が入っています。", MsgBoxStyle.OkOnly, "エラー！")
                 End If
                 analysis = False
                 Exit Function
@@ -81,9 +81,9 @@ Public Class FormVslotR
             NokosiRyo = CDbl(txtNokosi.Text)
             If NokosiRyo < 0 Then
                 If English Then
-                    MsgBox("Remainder is Minus Value. Input Plus Value.", 0 + 0, "Error!")
+                    MsgBox("Remainder is Minus Value. Input Plus Value.", MsgBoxStyle.OkOnly, "Error!")
                 Else
-                    MsgBox("残し量に、マイナスの値が入っています。", 0 + 0, "エラー！")
+                    MsgBox("残し量に、マイナスの値が入っています。", MsgBoxStyle.OkOnly, "エラー！")
                 End If
                 analysis = False
                 Exit Function
@@ -93,14 +93,14 @@ Public Class FormVslotR
             ' The enlarged ball must fit inside the arc, so RR below stays positive.
             If LengX <= CutR2 + NokosiRyo Then
                 If English Then
-                    MsgBox("Radius is same or less than cutter diameter.", 0 + 0, "Error!")
+                    MsgBox("Radius is same or less than cutter diameter.", MsgBoxStyle.OkOnly, "Error!")
                 Else
-                    MsgBox("円の半径が工具径と等しいか、または小さいです。", 0 + 0, "エラー！")
+                    MsgBox("円の半径が工具径と等しいか、または小さいです。", MsgBoxStyle.OkOnly, "エラー！")
                 End If
                 analysis = False
                 Exit Function
             End If
-            pai = 3.141592653589793#
+            pai = Math.PI
 
             If iFlg2 = 1 Then
                 VangR = Vang * pai / 180 ' Degree to Radian conversion
@@ -167,9 +167,9 @@ Public Class FormVslotR
             RapidZ = CDbl(txtZrapid.Text)
             If RapidZ <= 0 Then
                 If English Then
-                    MsgBox("Rapid Move Z Height is 0 or Minus Value.", 0 + 0, "Error!")
+                    MsgBox("Rapid Move Z Height is 0 or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
                 Else
-                    MsgBox("早送り高さ＞０ で入力してください。", 0 + 0, "エラー！")
+                    MsgBox("早送り高さ＞０ で入力してください。", MsgBoxStyle.OkOnly, "エラー！")
                 End If
                 analysis = False
                 Exit Function
@@ -181,9 +181,9 @@ Public Class FormVslotR
             FeedD = CInt(txtFeedD.Text)
             If Feed <= 0 Or Speed <= 0 Or FeedD <= 0 Then
                 If English Then
-                    MsgBox("Feed Rate or Spindle Speed is Zero, or Minus Value.", 0 + 0, "Error!")
+                    MsgBox("Feed Rate or Spindle Speed is Zero, or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
                 Else
-                    MsgBox("送り速度、または回転数が、０かマイナスです。", 0 + 0, "エラー！")
+                    MsgBox("送り速度、または回転数が、０かマイナスです。", MsgBoxStyle.OkOnly, "エラー！")
                 End If
                 analysis = False
                 Exit Function
@@ -194,9 +194,9 @@ Public Class FormVslotR
             Zkirikomi = CDbl(txtZkirikomi.Text)
             If Zkirikomi <= 0 Then
                 If English Then
-                    MsgBox("Interval of Surface is 0 or Minus Value.", 0 + 0, "Error!")
+                    MsgBox("Interval of Surface is 0 or Minus Value.", MsgBoxStyle.OkOnly, "Error!")
                 Else
-                    MsgBox("表面ピッチが入っていないか、マイナスの値が入っています。", 0 + 0, "エラー！")
+                    MsgBox("表面ピッチが入っていないか、マイナスの値が入っています。", MsgBoxStyle.OkOnly, "エラー！")
                 End If
                 analysis = False
                 Exit Function
@@ -208,9 +208,9 @@ Public Class FormVslotR
             ' logic relies on this.
             If Xkirikomi <= 0 Or Xkirikomi >= XMaxkiri Then
                 If English Then
-                    MsgBox("Input  0 < Standard Cutting Width < Limit Cutting Width", 0 + 0, "Error!")
+                    MsgBox("Input  0 < Standard Cutting Width < Limit Cutting Width", MsgBoxStyle.OkOnly, "Error!")
                 Else
-                    MsgBox("０＜標準切削幅＜最大切削幅　で入力してください。", 0 + 0, "エラー！")
+                    MsgBox("０＜標準切削幅＜最大切削幅　で入力してください。", MsgBoxStyle.OkOnly, "エラー！")
                 End If
                 analysis = False
                 Exit Function
@@ -810,9 +810,9 @@ Public Class FormVslotR
             inifile.Close()
         Catch ex As Exception
             If English Then
-                MsgBox(Curdr & "\VslotR.ini file is can't Write." & vbCrLf & ex.Message, 0 + 0, "Error!")
+                MsgBox(Curdr & "\VslotR.ini file is can't Write." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox(Curdr & "\VslotR.iniファイルが書き込めません。" & vbCrLf & ex.Message, 0 + 0, "エラー！")
+                MsgBox(Curdr & "\VslotR.iniファイルが書き込めません。" & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "エラー！")
             End If
         End Try
 
@@ -956,9 +956,9 @@ Public Class FormVslotR
     Private Sub btnEditC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditC.Click
         If txtDir.Text = "" Or txtFile2.Text = "" Then
             If English Then
-                MsgBox("Fill out the Directory & FileName.", 0 + 0, "Error!")
+                MsgBox("Fill out the Directory & FileName.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("ディレクトリとファイル名を埋めてください。", 0 + 0, "エラー！")
+                MsgBox("ディレクトリとファイル名を埋めてください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             Exit Sub
         End If
@@ -971,9 +971,9 @@ Public Class FormVslotR
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         If txtDir.Text = "" Or txtFile.Text = "" Then
             If English Then
-                MsgBox("Fill out the Directory & FileName.", 0 + 0, "Error!")
+                MsgBox("Fill out the Directory & FileName.", MsgBoxStyle.OkOnly, "Error!")
             Else
-                MsgBox("ディレクトリとファイル名を埋めてください。", 0 + 0, "エラー！")
+                MsgBox("ディレクトリとファイル名を埋めてください。", MsgBoxStyle.OkOnly, "エラー！")
             End If
             Exit Sub
         End If
