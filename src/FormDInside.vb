@@ -379,7 +379,7 @@ Public Class FormDInside
                 ' when the even split would exceed the limit width. Because analysis enforces
                 ' standard < limit, one extra pass always brings r under the limit. Example: p 5,
                 ' standard 3, limit 4. w 1 gives r 5, so w becomes 2 and r 2.5.
-                w = Int(Fix(p / Xkirikomi))
+                w = Fix(p / Xkirikomi)
                 If w = 0 Then
                     w = 1
                 End If
@@ -451,7 +451,7 @@ Public Class FormDInside
                 ' rCount is the ceiling of the height from YF down to the floor level divided by
                 ' the step, which equals RR(1 - cosP) / Zkirikomi. Example: 3.8 over a step of 1
                 ' gives 4, meaning three arc levels in the loop and the floor level after it.
-                rCount = Int(Fix((YF + Depth - NokosiRyo) / Zkirikomi))
+                rCount = Fix((YF + Depth - NokosiRyo) / Zkirikomi)
                 If YF + Depth - NokosiRyo > rCount * Zkirikomi Then
                     rCount = rCount + 1
                 End If
@@ -468,7 +468,7 @@ Public Class FormDInside
                     n = CentR.cpt.y - RR * ang - Corner
 
                     p = o - m
-                    w = Int(Fix(p / Xkirikomi))
+                    w = Fix(p / Xkirikomi)
                     If w = 0 Then
                         w = 1
                     End If
@@ -517,7 +517,7 @@ Public Class FormDInside
                 n = -Depth + NokosiRyo
 
                 p = o - m
-                w = Int(Fix(p / Xkirikomi))
+                w = Fix(p / Xkirikomi)
                 If w = 0 Then
                     w = 1
                 End If
@@ -615,7 +615,7 @@ Public Class FormDInside
 
             fl.WriteLine("( ----------------- DIAGONAL CUT ------------------ )")
             p = o - m
-            w = Int(Fix(p / Xkirikomi))
+            w = Fix(p / Xkirikomi)
             If w = 0 Then
                 w = 1
             End If
@@ -728,7 +728,7 @@ Public Class FormDInside
             m = CentR.cpt.x + i
             n = -Depth
             p = o - m
-            w = Int(Fix(p / Xkirikomi))
+            w = Fix(p / Xkirikomi)
             If w = 0 Then
                 w = 1
             End If

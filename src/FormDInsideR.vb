@@ -209,7 +209,6 @@ Public Class FormDInsideR
         Dim ZEnd, XEnd As Double
         Dim fm, fx, nm, nx As Double
         Dim j, tN As Integer
-        Dim cost(6) As Double
         Dim Writer As StreamWriter = Nothing
         Try
 

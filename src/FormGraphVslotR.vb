@@ -1,8 +1,8 @@
 Imports Microsoft.VisualBasic
 Imports System
 Imports System.Drawing
-Imports Math
-Imports kadoMath
+Imports System.Math
+Imports KadoMentori.kadoMath
 Imports Kadomen_UserMath
 Imports System.IO
 Imports System.Windows.Forms
@@ -135,8 +135,6 @@ Public Class FormGraphVslotR
         Dim lines(4) As Line
         Dim Lnb = New Line
         Dim Lnc = New Line
-        Dim Lnd = New Line
-        Dim Lne = New Line
         Dim pnto(4) As Pnt3D
         Dim Jpar(5) As Double
 
@@ -547,7 +545,7 @@ Public Class FormGraphVslotR
             Dim ix, iy As Integer
             Dim scal1 As Double
             Dim xp1, yp1 As Double
-            Dim xp0, yp0 As Integer
+            Dim yp0 As Integer
 
             isDrag = False          '描画終了
             ControlPaint.DrawReversibleFrame(theRectangle, Me.BackColor, FrameStyle.Dashed)

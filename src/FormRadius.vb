@@ -201,8 +201,6 @@ Public Class FormRadius
             ' An existing file at this path is replaced.
             NCFile = New System.IO.StreamWriter(FilePath)
 
-            Dim HikonoBunkatu As Double
-            HikonoBunkatu = CutR2 / NokosiRyo                    '引き残し分割
             Dim ZkakeR As Double
             ZkakeR = Corner + NokosiRyo
 
